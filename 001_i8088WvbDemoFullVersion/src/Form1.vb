@@ -1,4 +1,4 @@
-Imports i8088W_vbDemo_FullVersion.XPAC_IO
+Imports i8088W_vbDemo.XPAC_IO
 
 Public Class Form1
 	Const HIGH_LEVEL_Y As Integer = 40

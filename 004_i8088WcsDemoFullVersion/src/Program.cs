@@ -1,5 +1,6 @@
 using System;
 using System.Windows.Forms;
+using i8088W_vbDemo_FullVersion;
 
 namespace i8088W_csDemo_FullVersion
 {

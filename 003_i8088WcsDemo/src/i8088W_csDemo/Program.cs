@@ -2,6 +2,7 @@ namespace i8088W_csDemo
 {
     using System;
     using System.Windows.Forms;
+    using i8088W_vbDemo_FullVersion;
 
     /// <summary>
     /// Entry point of the demo; it only starts the message loop on the main form.

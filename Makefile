@@ -3,7 +3,7 @@ STUB = stubs/libpac_i8088W.so
 MONO = LD_LIBRARY_PATH=$(CURDIR)/stubs mono
 OUT = bin/Debug/net48
 
-.PHONY: all test run-vb run-cs run-cs-full
+.PHONY: all test run-vb run-cs run-cs-full example
 all: $(STUB)
 	@dotnet build i8088W.sln -nologo -v q -clp:NoSummary
 
@@ -21,3 +21,6 @@ run-cs: all
 
 run-cs-full: all
 	$(MONO) 004_i8088WcsDemoFullVersion/src/$(OUT)/i8088W_csDemo_FullVersion.exe
+
+example: all
+	@$(MONO) 003_i8088WcsDemo/src/XPAC_IO.Example/$(OUT)/XPAC_IO.Example.exe $(ARGS)

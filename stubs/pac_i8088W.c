@@ -57,7 +57,7 @@ static int set_counts(int slot, int channel, uint32_t high, uint32_t low)
 {
     int err = check(slot, channel);
     if (err) return err;
-    if ((uint64_t)high + low == 0 || (uint64_t)high + low > UINT32_MAX) return ERR_VALUE;
+    if ((uint64_t)high + low == 0) return ERR_VALUE;
     channels[slot][channel].high = high;
     channels[slot][channel].low = low;
     return 0;

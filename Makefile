@@ -5,7 +5,7 @@ OUT = bin/Debug/net48
 
 .PHONY: all test run-vb run-cs run-cs-full example
 all: $(STUB)
-	@dotnet build i8088W.sln -nologo -v q -clp:NoSummary
+	@dotnet build i8088W.sln -nologo -v q
 
 $(STUB): stubs/pac_i8088W.c
 	gcc -Wall -O2 -shared -fPIC -o $@ $< -lm

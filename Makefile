@@ -1,6 +1,6 @@
 # Builds the stand-in native library and the solution; runs the tests and the programs.
 STUB = stubs/libpac_i8088W.so
-MONO = LD_LIBRARY_PATH=$(CURDIR)/stubs mono
+MONO = FONTCONFIG_FILE=$(CURDIR)/fonts.conf LD_LIBRARY_PATH=$(CURDIR)/stubs mono
 OUT = bin/Debug/net48
 
 .PHONY: all test run-vb run-cs run-cs-full example

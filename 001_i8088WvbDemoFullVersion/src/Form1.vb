@@ -125,6 +125,7 @@ Public Class Form1
 		e.Graphics.DrawLine(myPen, right_x, lowLevelY, right_x, highLevelY)
 		' High tail after the period ends.
 		e.Graphics.DrawLine(myPen, right_x, highLevelY, panel1.Size.Width, highLevelY)
+		myPen.Dispose()
 
 		printOnePeriod(e)
 	End Sub
@@ -161,6 +162,7 @@ Public Class Form1
 		e.Graphics.DrawLine(myPen, len_x, highLevelY, margin, highLevelY)
 		e.Graphics.DrawLine(myPen, margin, highLevelY, margin, lowLevelY)
 		e.Graphics.DrawLine(myPen, margin, lowLevelY, right_x, lowLevelY)
+		myPen.Dispose()
 	End Sub
 
 	Private Sub button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button4.Click

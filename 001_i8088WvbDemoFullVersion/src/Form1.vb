@@ -39,7 +39,7 @@ Public Class Form1
 
         ' This assumes the CountMode enum values equal the combo item order: "Burst Count" first,
         ' then "Continuous".
-        cbbCountMode.SelectedIndex = Convert.ToInt32(_i8088W.CountMode.Continuous)
+        cbbCountMode.SelectedIndex = _i8088W.CountMode.Continuous
         countMode = _i8088W.CountMode.Continuous
 
         cbbTriggerState.SelectedIndex = 0
@@ -109,59 +109,47 @@ Public Class Form1
 	''' Draws the gray frame first, then the black waveform of one period read back from the card.
 	''' </summary>
 	Private Sub panel1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles panel1.Paint
-		Dim len_x As Integer = LEFT_SIDE_X
-		Dim right_x As Integer = RIGHT_SIDE_X
-		Dim lowLevelY As Integer = LOW_LEVEL_Y
-		Dim highLevelY As Integer = HIGH_LEVEL_Y
 		Dim margin As Integer = LEFT_SIDE_X
 
 		Dim myPen As New Pen(Color.Gray)
-		e.Graphics.DrawLine(myPen, len_x, 0, len_x, highLevelY \ 2)
-		e.Graphics.DrawLine(myPen, right_x, 0, right_x, highLevelY \ 2)
-		e.Graphics.DrawLine(myPen, len_x, highLevelY \ 4, len_x + margin, highLevelY \ 4)
-		e.Graphics.DrawLine(myPen, right_x, highLevelY \ 4, right_x - margin, highLevelY \ 4)
+		e.Graphics.DrawLine(myPen, LEFT_SIDE_X, 0, LEFT_SIDE_X, HIGH_LEVEL_Y \ 2)
+		e.Graphics.DrawLine(myPen, RIGHT_SIDE_X, 0, RIGHT_SIDE_X, HIGH_LEVEL_Y \ 2)
+		e.Graphics.DrawLine(myPen, LEFT_SIDE_X, HIGH_LEVEL_Y \ 4, LEFT_SIDE_X + margin, HIGH_LEVEL_Y \ 4)
+		e.Graphics.DrawLine(myPen, RIGHT_SIDE_X, HIGH_LEVEL_Y \ 4, RIGHT_SIDE_X - margin, HIGH_LEVEL_Y \ 4)
 		' Low lead-in before the period starts.
-		e.Graphics.DrawLine(myPen, 0, lowLevelY, len_x, lowLevelY)
-		e.Graphics.DrawLine(myPen, right_x, lowLevelY, right_x, highLevelY)
+		e.Graphics.DrawLine(myPen, 0, LOW_LEVEL_Y, LEFT_SIDE_X, LOW_LEVEL_Y)
+		e.Graphics.DrawLine(myPen, RIGHT_SIDE_X, LOW_LEVEL_Y, RIGHT_SIDE_X, HIGH_LEVEL_Y)
 		' High tail after the period ends.
-		e.Graphics.DrawLine(myPen, right_x, highLevelY, panel1.Size.Width, highLevelY)
+		e.Graphics.DrawLine(myPen, RIGHT_SIDE_X, HIGH_LEVEL_Y, panel1.Size.Width, HIGH_LEVEL_Y)
 		myPen.Dispose()
 
 		printOnePeriod(e)
 	End Sub
 
 	Private Sub printOnePeriod(ByVal e As System.Windows.Forms.PaintEventArgs)
-		Dim len_x As Integer = LEFT_SIDE_X
-		Dim right_x As Integer = RIGHT_SIDE_X
-		Dim lowLevelY As Integer = LOW_LEVEL_Y
-		Dim highLevelY As Integer = HIGH_LEVEL_Y
+		Dim frequencyMultipliedBy10 As UInteger = 100
+		Dim dutyCycleMultipliedBy10 As UInteger = 0
 
-		Dim highCount As UInteger = 100
-		Dim lowCount As UInteger = 0
+		i8088W.GetRealPWMDutyMultipliedBy10(slot, channel, frequencyMultipliedBy10, dutyCycleMultipliedBy10)
 
-		' highCount comes back as frequency × 10 and lowCount as duty × 10, as the divisions by 10
-		' below show.
-		i8088W.GetRealPWMDutyMultipliedBy10(slot, channel, highCount, lowCount)
-
-        ' lowCount holds duty × 10. Multiplying by 270 / 1000 scales 0–100 % onto the 270 px
-        ' between LEFT_SIDE_X and RIGHT_SIDE_X, and + 20 adds the left offset. Example: 50 % gives
-        ' lowCount 500, then 135 + 20 = 155 px.
-        Dim margin As Integer = Convert.ToInt32(((lowCount * 270) / 1000) + 20)
-		Dim highTime, lowTime, period As Single
-		highTime = Convert.ToSingle(highCount) / 10
-		lowTime = Convert.ToSingle(lowCount) / 10
+        ' Scales 0–100 % onto the 270 px between LEFT_SIDE_X and RIGHT_SIDE_X, then adds the left
+        ' offset. Example: 50 % gives dutyCycleMultipliedBy10 500, then 135 + 20 = 155 px.
+        Dim fallingEdgeX As Integer = Convert.ToInt32(((dutyCycleMultipliedBy10 * (RIGHT_SIDE_X - LEFT_SIDE_X)) / 1000) + LEFT_SIDE_X)
+		Dim frequency, dutyCycle, period As Single
+		frequency = Convert.ToSingle(frequencyMultipliedBy10) / 10
+		dutyCycle = Convert.ToSingle(dutyCycleMultipliedBy10) / 10
 		' The 0.01 keeps a frequency of 0 from dividing by zero. Example: 1000 Hz gives 1000 /
 		' 1000.01, which prints as 1.000 ms.
-		period = 1000 / (highTime + 0.01F)
+		period = 1000 / (frequency + 0.01F)
 
-		lbPeriod.Text = (period.ToString("F3") + (" ms (freq= " + (highTime.ToString() + " Hz)")))
-		lbDutyCycle.Text = "duty cycle = " + lowTime.ToString() + " %"
+		lbPeriod.Text = period.ToString("F3") + " ms (freq= " + frequency.ToString() + " Hz)"
+		lbDutyCycle.Text = "duty cycle = " + dutyCycle.ToString() + " %"
 
 		Dim myPen As New Pen(Color.Black)
-		e.Graphics.DrawLine(myPen, len_x, highLevelY, len_x, lowLevelY)
-		e.Graphics.DrawLine(myPen, len_x, highLevelY, margin, highLevelY)
-		e.Graphics.DrawLine(myPen, margin, highLevelY, margin, lowLevelY)
-		e.Graphics.DrawLine(myPen, margin, lowLevelY, right_x, lowLevelY)
+		e.Graphics.DrawLine(myPen, LEFT_SIDE_X, HIGH_LEVEL_Y, LEFT_SIDE_X, LOW_LEVEL_Y)
+		e.Graphics.DrawLine(myPen, LEFT_SIDE_X, HIGH_LEVEL_Y, fallingEdgeX, HIGH_LEVEL_Y)
+		e.Graphics.DrawLine(myPen, fallingEdgeX, HIGH_LEVEL_Y, fallingEdgeX, LOW_LEVEL_Y)
+		e.Graphics.DrawLine(myPen, fallingEdgeX, LOW_LEVEL_Y, RIGHT_SIDE_X, LOW_LEVEL_Y)
 		myPen.Dispose()
 	End Sub
 
@@ -264,8 +252,7 @@ Public Class Form1
 
 	Private Sub button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button2.Click
 		If initialized(slot - 1) Then
-			' Eight elements, indices 0 to 7, one per channel.
-			Dim sync(7) As Boolean
+			Dim sync(CHANNEL_COUNT - 1) As Boolean
 			i8088W.GetSynchronizedChannel(slot, sync)
 			Dim i As Integer
 			For i = 0 To CHANNEL_COUNT - 1
@@ -333,7 +320,7 @@ Public Class Form1
 	Private Sub button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button11.Click
 		If initialized(slot - 1) Then
 			Dim di As UInteger = 0
-			Dim ch(7) As Boolean
+			Dim ch(CHANNEL_COUNT - 1) As Boolean
 			i8088W.GetDI(slot, di, ch)
 
             ' Two hex digits cover eight channel bits. The "0x" prefix is a separate label.
@@ -355,15 +342,15 @@ Public Class Form1
 	Private Sub button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button10.Click
 		If initialized(slot - 1) Then
 			Dim activeCh As UInteger = 0
-            Dim trigSetting(7) As Boolean
-			i8088W.GetPWMActiveState(slot, activeCh, trigSetting)
+            Dim activeStates(CHANNEL_COUNT - 1) As Boolean
+			i8088W.GetPWMActiveState(slot, activeCh, activeStates)
 
 			tbActiveState.Text = activeCh.ToString("X2")
 
 
 			Dim i As Integer
 			For i = 0 To CHANNEL_COUNT - 1
-				If trigSetting(i) Then
+				If activeStates(i) Then
 					lvInfo.Items(i).SubItems(2).Text = "Yes"
 				Else
 					lvInfo.Items(i).SubItems(2).Text = "No"
@@ -376,18 +363,18 @@ Public Class Form1
 
 	Private Sub button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button12.Click
 		If initialized(slot - 1) Then
-            Dim highCount As UInteger = 0
-            Dim lowCount As UInteger = 0
+            Dim frequencyMultipliedBy10 As UInteger = 0
+            Dim dutyCycleMultipliedBy10 As UInteger = 0
 			Dim freq, duty As Single
 
 			Dim i As Integer
 			For i = 0 To CHANNEL_COUNT - 1
 				' Reads all eight channels, regardless of the selected channel.
-				i8088W.GetRealPWMDutyMultipliedBy10(slot, i, highCount, lowCount)
-				freq = Convert.ToSingle(highCount) / 10
+				i8088W.GetRealPWMDutyMultipliedBy10(slot, i, frequencyMultipliedBy10, dutyCycleMultipliedBy10)
+				freq = Convert.ToSingle(frequencyMultipliedBy10) / 10
 				lvInfo.Items(i).SubItems(3).Text = freq.ToString()
 
-				duty = Convert.ToSingle(lowCount) / 10
+				duty = Convert.ToSingle(dutyCycleMultipliedBy10) / 10
 				lvInfo.Items(i).SubItems(4).Text = duty.ToString()
 			Next
         Else

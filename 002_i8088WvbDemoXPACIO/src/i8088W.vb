@@ -153,13 +153,13 @@ Public Class i8088W
 		Dim charArray As Char() = New Char(len - 1) {}
 		' Bytes outside 7-bit ASCII decode as '?'.
 		enc.GetChars(libDate, 0, libDate.Length, charArray, 0)
-		Return New [String](charArray)
+		Return New String(charArray)
 	End Function
 
 	Public Shared Function SetPWMCountMode(ByVal slot As Integer, ByVal channel As Integer, ByVal countMode As _i8088W.CountMode) As Integer
 		' The native side takes a plain Integer, so the enum values 0 and 1 are passed as they
 		' are.
-		Return LANNOTRA_i8088W._SetPWMCountMode(slot, channel, CInt(countMode))
+		Return LANNOTRA_i8088W._SetPWMCountMode(slot, channel, countMode)
 	End Function
 
 	Public Shared Function SetSynchronizedChannel(ByVal slot As Integer, ByVal channel As Integer, ByVal enableBit As Boolean) As Integer
@@ -179,7 +179,7 @@ Public Class i8088W
 		Dim syncCh As Integer() = New Integer(CHANNEL_COUNT - 1) {}
 		' The native result is returned, but the output array is filled whether or not the
 		' call succeeded.
-		Dim i As Integer = LANNOTRA_i8088W._GetSynchronizedChannel(slot, syncCh)
+		Dim result As Integer = LANNOTRA_i8088W._GetSynchronizedChannel(slot, syncCh)
 		For j As Integer = 0 To CHANNEL_COUNT - 1
 			' Only positive values mean synchronized; zero and negative values both give
 			' False.
@@ -191,26 +191,26 @@ Public Class i8088W
 				synchronizedChannels(j) = False
 			End If
 		Next
-		Return i
+		Return result
 	End Function
 
 	Public Shared Function SetHardwareTriggerChannel(ByVal slot As Integer, ByVal channel As Integer, ByVal trigStat As _i8088W.triggerState) As Integer
-		Return LANNOTRA_i8088W._SetHardwareTriggerChannel(slot, channel, CInt(trigStat))
+		Return LANNOTRA_i8088W._SetHardwareTriggerChannel(slot, channel, trigStat)
 	End Function
 
 	Public Shared Function GetHardwareTriggerChannel(ByVal slot As Integer, ByVal channel As Integer, ByRef trigStat As _i8088W.triggerState) As Integer
 		Dim value As Integer = 0
-		Dim i As Integer = LANNOTRA_i8088W._GetHardwareTriggerChannel(slot, channel, value)
+		Dim result As Integer = LANNOTRA_i8088W._GetHardwareTriggerChannel(slot, channel, value)
 		' CType does not check the value, so an integer outside 0 to 2 becomes an undefined
 		' triggerState rather than an error.
 		trigStat = CType(value, _i8088W.triggerState)
-		Return i
+		Return result
 	End Function
 
 	Public Shared Function GetDI(ByVal slot As Integer, ByRef diValue As UInt32, ByVal diArray As Boolean()) As Integer
 		' diArray must hold at least CHANNEL_COUNT elements, and every element is overwritten.
 		Dim value As Integer() = New Integer(CHANNEL_COUNT - 1) {}
-		Dim i As Integer = LANNOTRA_i8088W._GetDI(slot, diValue, value)
+		Dim result As Integer = LANNOTRA_i8088W._GetDI(slot, diValue, value)
 		For j As Integer = 0 To CHANNEL_COUNT - 1
 			' Unlike GetSynchronizedChannel, any nonzero value, negative included, counts as
 			' True.
@@ -220,14 +220,14 @@ Public Class i8088W
 				diArray(j) = True
 			End If
 		Next
-		Return i
+		Return result
 	End Function
 
 	Public Shared Function GetPWMActiveState(ByVal slot As Integer, ByRef activeState As UInt32, ByVal activeStateArray As Boolean()) As Integer
 		' activeStateArray must hold at least CHANNEL_COUNT elements, and every element is
 		' overwritten.
 		Dim value As Integer() = New Integer(CHANNEL_COUNT - 1) {}
-		Dim i As Integer = LANNOTRA_i8088W._GetPWMActiveState(slot, activeState, value)
+		Dim result As Integer = LANNOTRA_i8088W._GetPWMActiveState(slot, activeState, value)
 		For j As Integer = 0 To CHANNEL_COUNT - 1
 			If value(j) = 0 Then
 				activeStateArray(j) = False
@@ -235,7 +235,7 @@ Public Class i8088W
 				activeStateArray(j) = True
 			End If
 		Next
-		Return i
+		Return result
 	End Function
 
 	' To keep backward compatible with older program

@@ -282,20 +282,20 @@ namespace XPAC_IO
 namespace XPAC_IO._i8088W
 {
     #region enum
+    /// <summary>
+    /// Raw values passed to the library as the count mode.
+    /// </summary>
     public enum CountMode
     {
-        /// <summary>
-        /// Raw values passed to the library as the count mode.
-        /// </summary>
         BurstCount = 0,
         Continuous = 1
     }
 
+    /// <summary>
+    /// Raw values passed to and read back from the library as the hardware trigger setting.
+    /// </summary>
     public enum triggerState
     {
-        /// <summary>
-        /// Raw values passed to and read back from the library as the hardware trigger setting.
-        /// </summary>
         Disabled = 0,
         Start = 1,
         Stop = 2

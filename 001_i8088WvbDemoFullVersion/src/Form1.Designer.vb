@@ -37,6 +37,9 @@ Partial Class Form1
         Dim ListViewItem15 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
         Dim ListViewItem16 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
         Dim ListViewItem17 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
+        Dim ListViewItem18 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
+        Dim ListViewItem19 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
+        Dim ListViewItem20 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
         Me.tabControl1 = New System.Windows.Forms.TabControl
         Me.tabPage1 = New System.Windows.Forms.TabPage
         Me.lvBasics = New System.Windows.Forms.ListView
@@ -944,19 +947,16 @@ Partial Class Form1
         ListViewItem17.SubItems.Add("")
         ListViewItem17.SubItems.Add("")
         ListViewItem17.SubItems.Add("")
-        Dim ListViewItem18 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
         ListViewItem18.Text = "5"
         ListViewItem18.SubItems.Add("")
         ListViewItem18.SubItems.Add("")
         ListViewItem18.SubItems.Add("")
         ListViewItem18.SubItems.Add("")
-        Dim ListViewItem19 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
         ListViewItem19.Text = "6"
         ListViewItem19.SubItems.Add("")
         ListViewItem19.SubItems.Add("")
         ListViewItem19.SubItems.Add("")
         ListViewItem19.SubItems.Add("")
-        Dim ListViewItem20 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem
         ListViewItem20.Text = "7"
         ListViewItem20.SubItems.Add("")
         ListViewItem20.SubItems.Add("")
